@@ -517,7 +517,7 @@ Module Module1
 
     Public Declare Function WaitForSingleObject Lib "kernel32" Alias "WaitForSingleObject" (ByVal hHandle As Long, ByVal dwMilliseconds As Long) As Long
 
-    Public Sub mythreadrun()
+    Public Sub mythreadrun(ByVal threadName As Object)
         ' -1 is an infinite timeout. A return of 0 means the speech-complete event was signaled.
         If WaitForSingleObject(Vox.SpeakCompleteEvent(), -1) = 0 Then
             Form1.Button21.Focus()
