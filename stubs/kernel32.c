@@ -95,15 +95,13 @@ int64_t WritePrivateProfileStringA(const char *section, const char *key, const c
     int found = find(text, section, key, &old, &old_end, &at, &after);
     FILE *f = fopen(path, "wb");
     if (!f) { free(text); return 0; }
-    if (found == 1) {
-        fwrite(text, 1, at - text, f);
-        fprintf(f, "%s=%s\n%s", key, value, after);
-    } else {
-        fwrite(text, 1, at - text, f);
+    fwrite(text, 1, at - text, f);
+    if (found != 1) {
         if (at > text && at[-1] != '\n') fputc('\n', f);
         if (found < 0) fprintf(f, "[%s]\n", section);
-        fprintf(f, "%s=%s\n%s", key, value, at);
+        after = at;
     }
+    fprintf(f, "%s=%s\n%s", key, value, after);
     int ok = fclose(f) == 0;
     free(text);
     return ok;
