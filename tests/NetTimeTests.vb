@@ -13,11 +13,11 @@ Public Class NetTimeTests
         Dim server As New Threading.Thread(Sub() TimeServer.Main({port.ToString()})) With {.IsBackground = True}
         server.Start()
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", port)
-        Dim time = Getnettime()
+        Dim time As Date
         For attempt = 1 To 50
+            time = Getnettime()
             If time.Year > 1970 Then Exit For
             Threading.Thread.Sleep(100)
-            time = Getnettime()
         Next
         Dim expected = Date.UtcNow.AddHours(8)
         Assert.InRange(time, expected.AddMinutes(-1), expected.AddMinutes(1))
