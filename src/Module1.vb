@@ -403,7 +403,7 @@ Module Module1
         MyNumber = Right("000" & MyNumber, 3)
 
         If Mid(MyNumber, 1, 1) <> "0" Then
-            Result = GetDigit(Mid(MyNumber, 1, 1)) & " Hundred And "
+            Result = GetDigit(Mid(MyNumber, 1, 1)) & " Hundred" & If(Mid(MyNumber, 2) = "00", "", " And ")
         Else
             ' A group with no hundreds digit starts with " And ", which is why NumtoEn strips a
             ' leading "And".

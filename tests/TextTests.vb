@@ -22,6 +22,7 @@ Public Class TextTests
     <InlineData("1234", " One Thousand Two Hundred And Thirty Four")>
     <InlineData("1005", " One Thousand  And Five")>
     <InlineData("1000000", " One Million")>
+    <InlineData("100", "One Hundred")>
     <InlineData("40", " Forty")>
     <InlineData("12.5", " Twelve")>
     Public Sub NumtoEnSpellsTheIntegerPart(number As String, words As String)
