@@ -326,12 +326,13 @@ Module Module1
             Dim myhr As Net.HttpWebRequest = Net.WebRequest.Create("http://www.baidu.com")
             ' The Date header of the first response is enough, so redirects are not followed.
             myhr.AllowAutoRedirect = False '不跳转到该网址
-            Dim mywr As Net.HttpWebResponse = myhr.GetResponse
-            Dim mydate = mywr.Headers("Date").ToString
-            '转本地  TimeZoneInfo.Utc.Id 格林时间的ID  "China Standard Time"上海所在时区
-            Dim mydat2 = TimeZoneInfo.ConvertTimeBySystemTimeZoneId(
-            CDate(CStr(TimeZoneInfo.ConvertTimeToUtc(CDate(mydate)))), TimeZoneInfo.Utc.Id, "China Standard Time")
-            Return mydat2
+            Using mywr As Net.HttpWebResponse = myhr.GetResponse
+                Dim mydate = mywr.Headers("Date").ToString
+                '转本地  TimeZoneInfo.Utc.Id 格林时间的ID  "China Standard Time"上海所在时区
+                Dim mydat2 = TimeZoneInfo.ConvertTimeBySystemTimeZoneId(
+                CDate(CStr(TimeZoneInfo.ConvertTimeToUtc(CDate(mydate)))), TimeZoneInfo.Utc.Id, "China Standard Time")
+                Return mydat2
+            End Using
         Catch ex As Exception
             Return "1970/1/1 1:1:1"
         End Try

@@ -19,6 +19,9 @@ Public Class NetTimeTests
             If time.Year > 1970 Then Exit For
             Threading.Thread.Sleep(100)
         Next
+        For repeat = 1 To 3
+            time = Getnettime()
+        Next
         Dim expected = Date.UtcNow.AddHours(8)
         Assert.InRange(time, expected.AddMinutes(-1), expected.AddMinutes(1))
     End Sub
