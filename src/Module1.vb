@@ -25,7 +25,7 @@ Module Module1
                (ByVal lpApplicationName As String, _
                 ByVal lpKeyName As String, _
                 ByVal lpString As String, _
-                ByVal lpFileName As String) As Long
+                ByVal lpFileName As String) As Integer
     Public Function WriteOneString(ByVal section As String, ByVal key As String, ByVal value As String, ByVal filename As String) As Long
 
         Dim temp As String = New String(" "c, 1000)
@@ -516,7 +516,7 @@ Module Module1
         my线程3.Join()
     End Sub
 
-    Public Declare Function WaitForSingleObject Lib "kernel32" Alias "WaitForSingleObject" (ByVal hHandle As Long, ByVal dwMilliseconds As Long) As Long
+    Public Declare Function WaitForSingleObject Lib "kernel32" Alias "WaitForSingleObject" (ByVal hHandle As IntPtr, ByVal dwMilliseconds As Integer) As Integer
 
     Public Sub mythreadrun(ByVal threadName As Object)
         ' -1 is an infinite timeout. A return of 0 means the speech-complete event was signaled.

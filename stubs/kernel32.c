@@ -86,7 +86,7 @@ int64_t GetPrivateProfileStringA(const char *section, const char *key, const cha
     return (int64_t)strlen(buffer);
 }
 
-int64_t WritePrivateProfileStringA(const char *section, const char *key, const char *value,
+int32_t WritePrivateProfileStringA(const char *section, const char *key, const char *value,
                                    const char *path)
 {
     char *text = load(path);
@@ -107,12 +107,12 @@ int64_t WritePrivateProfileStringA(const char *section, const char *key, const c
     return ok;
 }
 
-/* The handle is a file descriptor; it is signalled while it is readable. */
-int64_t WaitForSingleObject(int64_t handle, int64_t milliseconds)
+/* The handle is a file descriptor; it is signalled while it is readable. -1 (INFINITE) waits for
+   ever, as poll does with any negative time-out. */
+int32_t WaitForSingleObject(intptr_t handle, int32_t milliseconds)
 {
     struct pollfd p = { (int)handle, POLLIN, 0 };
-    int timeout = milliseconds < 0 || milliseconds == 0xFFFFFFFF ? -1 : (int)milliseconds;
-    int n = poll(&p, 1, timeout);
+    int n = poll(&p, 1, milliseconds);
     if (n == 0) return 258;
     return n > 0 && (p.revents & POLLIN) ? 0 : -1;
 }
