@@ -521,7 +521,10 @@ Module Module1
     Public Sub mythreadrun(ByVal threadName As Object)
         ' -1 is an infinite timeout. A return of 0 means the speech-complete event was signaled.
         If WaitForSingleObject(Vox.SpeakCompleteEvent(), -1) = 0 Then
-            Form1.Button21.Focus()
+            ' Form1's default instance is per thread, so the open window is found and its own
+            ' thread focuses the button.
+            Dim window As Form1 = Application.OpenForms("Form1")
+            window?.BeginInvoke(New MethodInvoker(Sub() window.Button21.Focus()))
         End If
 
 

@@ -49,7 +49,15 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub MainReturnsWhileTheVoiceIsIdle()
-        Assert.True(Task.Run(AddressOf Module1.Main).Wait(10000))
+    Public Sub MainReturnsWhileTheVoiceIsIdleAndFocusesReadInTheOpenWindow()
+        Dim window = ENSb.My.Forms.Form1
+        window.Show()
+        Try
+            Assert.True(Task.Run(AddressOf Module1.Main).Wait(10000))
+            Application.DoEvents()
+            Assert.Same(window.Button21, window.ActiveControl)
+        Finally
+            window.Close()
+        End Try
     End Sub
 End Class
