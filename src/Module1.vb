@@ -399,7 +399,7 @@ Module Module1
 
         ' A group whose value is 0 returns Nothing, so NumtoEn adds neither words nor a scale word
         ' for it. 1000000 gives "One Million".
-        If Val(MyNumber) = 0 Then Return GetHundreds
+        If Val(MyNumber) = 0 Then Return Nothing
         ' The group is padded to three digits, so "7" becomes "007".
         MyNumber = Right("000" & MyNumber, 3)
 
