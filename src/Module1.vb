@@ -28,8 +28,7 @@ Module Module1
                 ByVal lpFileName As String) As Integer
     Public Function WriteOneString(ByVal section As String, ByVal key As String, ByVal value As String, ByVal filename As String) As Long
 
-        Dim temp As String = New String(" "c, 1000)
-        temp = value + Chr(0)
+        Dim temp As String = value + Chr(0)
         ' The Boolean result becomes -1 on success and 0 on failure, so callers should test for a
         ' nonzero value.
         WriteOneString = WritePrivateProfileString(section, key, temp, filename) <> 0
@@ -70,7 +69,6 @@ Module Module1
         If String.IsNullOrEmpty(myIV) Then myIV = "IV__HERE"
 
         Dim EncryptCsp As New Security.Cryptography.DESCryptoServiceProvider()
-        Dim DType = System.Text.Encoding.Default.GetBytes(SourceStr)
 
         ' DES takes an 8-byte key and an 8-byte IV, so both strings must encode to exactly 8 UTF-8
         ' bytes or the assignment throws.
@@ -116,8 +114,7 @@ Module Module1
         Dim MStream As New IO.MemoryStream(bytes)
         Dim CStream As New Security.Cryptography.CryptoStream(MStream, DecryptCSP.CreateDecryptor, Security.Cryptography.CryptoStreamMode.Read)
         Dim SReader As New IO.StreamReader(CStream)
-        Dim mstr = SReader.ReadToEnd()
-        Return mstr
+        Return SReader.ReadToEnd()
     End Function
     Public Sub SettingButtonColor(ByVal sender As Color)
         Form1.Button1.BackColor = sender
@@ -329,9 +326,8 @@ Module Module1
             Using mywr As Net.HttpWebResponse = myhr.GetResponse
                 Dim mydate = mywr.Headers("Date").ToString
                 '转本地  TimeZoneInfo.Utc.Id 格林时间的ID  "China Standard Time"上海所在时区
-                Dim mydat2 = TimeZoneInfo.ConvertTimeBySystemTimeZoneId(
+                Return TimeZoneInfo.ConvertTimeBySystemTimeZoneId(
                 CDate(CStr(TimeZoneInfo.ConvertTimeToUtc(CDate(mydate)))), TimeZoneInfo.Utc.Id, "China Standard Time")
-                Return mydat2
             End Using
         Catch ex As Exception
             Return "1970/1/1 1:1:1"
