@@ -101,9 +101,6 @@ Module Module1
         If String.IsNullOrEmpty(SourceStr) Then
             Return SourceStr
         End If
-        If SourceStr = "" Then
-            Return SourceStr
-        End If
         If String.IsNullOrEmpty(myKey) Then myKey = "KEY_HERE"
         If String.IsNullOrEmpty(myIV) Then myIV = "IV__HERE"
         Dim DecryptCSP As New Security.Cryptography.DESCryptoServiceProvider
