@@ -251,11 +251,11 @@ Module Module1
         Next MyReturn
 
 
-        Dim gs As String = ""
+        Dim memory As String = ""
         Dim objWMIService As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("select * from Win32_ComputerSystem")
         For Each objItem As Object In objWMIService.Get
 
-            gs = objItem("TotalPhysicalMemory")
+            memory = objItem("TotalPhysicalMemory")
         Next
         Machno(1) = "o"
         Machno(4) = "E"
@@ -280,14 +280,14 @@ Module Module1
         ' The number 8 is stored as the string "8".
         Machno(11) = 8
 
-        If gs <> "" Then
-            datelong = Len(gs)
+        If memory <> "" Then
+            datelong = Len(memory)
             ' TotalPhysicalMemory is a byte count, so the last characters are digits. For
             ' 8589934592, positions 9, 7, 5 and 4 give 2, 5, 3 and 9 for Machno 12, 7, 0 and 8.
-            Machno(12) = gs(datelong - 1)
-            Machno(7) = gs(datelong - 3)
-            Machno(0) = gs(datelong - 5)
-            Machno(8) = gs(datelong - 6)
+            Machno(12) = memory(datelong - 1)
+            Machno(7) = memory(datelong - 3)
+            Machno(0) = memory(datelong - 5)
+            Machno(8) = memory(datelong - 6)
 
         Else
             ' These fixed characters take the place of the memory digits so that all 18 slots are
