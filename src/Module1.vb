@@ -512,8 +512,8 @@ Module Module1
     Public Declare Function WaitForSingleObject Lib "kernel32" Alias "WaitForSingleObject" (ByVal hHandle As IntPtr, ByVal dwMilliseconds As Integer) As Integer
 
     Public Sub mythreadrun(ByVal threadName As Object)
-        ' -1 is an infinite timeout. A return of 0 means the speech-complete event was signaled.
-        If WaitForSingleObject(Vox.SpeakCompleteEvent(), -1) = 0 Then
+        ' A return of 0 means the speech-complete event was signaled.
+        If WaitForSingleObject(Vox.SpeakCompleteEvent(), Threading.Timeout.Infinite) = 0 Then
             ' Form1's default instance is per thread, so the open window is found and its own
             ' thread focuses the button.
             Dim window As Form1 = Application.OpenForms("Form1")
