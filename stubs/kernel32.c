@@ -80,8 +80,10 @@ int64_t GetPrivateProfileStringA(const char *section, const char *key, const cha
     const char *value, *value_end, *line_start, *line_end;
     if (text && find(text, section, key, &value, &value_end, &line_start, &line_end) == 1)
         trimmed(value, value_end, buffer, size);
-    else
-        trimmed(def ? def : "", def ? def + strlen(def) : "", buffer, size);
+    else {
+        if (!def) def = "";
+        trimmed(def, def + strlen(def), buffer, size);
+    }
     free(text);
     return (int64_t)strlen(buffer);
 }
